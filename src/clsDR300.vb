@@ -402,7 +402,7 @@ Public Class clsDR300
             strRet = strRet & "0"
             strRet = strRet & .str文字間
             ' The count is in Shift_JIS bytes, so a full-width character counts 2.
-            strRet = strRet & System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(.strName)
+            strRet = strRet & System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(.strName).ToString("00")
             strRet = strRet & .str縦拡大
             strRet = strRet & .str横拡大
             strRet = strRet & .str18_21
@@ -461,7 +461,7 @@ Public Class clsDR300
         End Try
     End Function
     ' 入力されたラベルフィールドデータを対応する設定データに置き換える
-    Private Function GetData(udtItemForm As ItemForm, udtItem As typeSATO.Item) As String
+    Friend Function GetData(udtItemForm As ItemForm, udtItem As typeSATO.Item) As String
         Dim strRet As String = ""
         Dim strFormat As String = "#,###,##0"
 

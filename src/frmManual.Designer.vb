@@ -222,7 +222,7 @@ Partial Class frmManual
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(128, 22)
         Me.Label22.TabIndex = 54
-        Me.Label22.Text = "原単価(税抜):"
+        Me.Label22.Text = "原単価(税込):"
         Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtDKIN
@@ -262,7 +262,7 @@ Partial Class frmManual
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(128, 22)
         Me.Label23.TabIndex = 53
-        Me.Label23.Text = "原単価(税込):"
+        Me.Label23.Text = "原単価(税抜):"
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'txtMAKER

@@ -29,6 +29,7 @@ Namespace AxMLMECONTROLLib
         Public Property MultiCut As Integer
 
         Private mobjWriter As StreamWriter
+        Private ReadOnly mlstNames As New List(Of String)
         Private ReadOnly mdicData As New Dictionary(Of String, String)
 
         ''' <summary>The layout's input fields from the intPos-th on; 0 when read, -1 when the file can't be.</summary>
@@ -40,24 +41,21 @@ Namespace AxMLMECONTROLLib
                 Return -1
             End Try
             Dim lstFields As New List(Of String)
+            mlstNames.Clear()
             For i As Integer = intPos To strLines.Length - 1
-                If strLines(i).Trim <> "" Then lstFields.Add(strLines(i))
+                If strLines(i).Trim = "" Then Continue For
+                lstFields.Add(strLines(i))
+                mlstNames.Add(strLines(i).Split(","c)(0))
             Next
             objFieldsData = lstFields.ToArray
             Return 0
         End Function
 
-        ''' <summary>Hands the value of one input field over; -1 where the layout has no such field.</summary>
+        ''' <summary>Hands the value of one input field over; -1 where the fields last read have no such name.</summary>
         Public Function SetInputData(ByVal strName As String, ByVal strData As String) As Integer
-            Dim objFields As Object = Nothing
-            If GetInputFields(0, objFields) <> 0 Then Return -1
-            For Each strField As String In CType(objFields, String())
-                If strField.Split(","c)(0) = strName Then
-                    mdicData(strName) = strData
-                    Return 0
-                End If
-            Next
-            Return -1
+            If Not mlstNames.Contains(strName) Then Return -1
+            mdicData(strName) = strData
+            Return 0
         End Function
 
         Public Function OpenPort(ByVal intPort As Integer) As Integer

@@ -22,7 +22,6 @@ Public Class clsCommDB
 
         With mcmdMate
             .CommandText = strSQL
-            .Connection = mcnnMate
             .Parameters.Clear()
             For i As Integer = 0 To objParams.Length - 2 Step 2
                 .Parameters.Add(CStr(objParams(i)), OracleType.Number).Value = objParams(i + 1)

@@ -348,12 +348,14 @@ Public Class clsDR300
                             Exit For
                         End If
                     Next
+                    ' ラベルにないフィールドは送らない
+                    If i = glstItemForm.Count Then Continue For
                     '' 印刷伝票データ編集（Item用）
                     strValue = GetData(glstItemForm(i), udtItem)
                     udtFieldParam = glstFieldParam(i2)
-                    ' Here the count is strValue.Length in characters. For fixed text,
-                    ' MakeFieldParam_固定文字 counts Shift_JIS bytes instead.
-                    strBAC = udtFieldParam.GetParamStr(strValue.Length)
+                    ' The count is in bytes sent: two for a character that iso-2022-jp encodes
+                    ' after ESC (see the loop below), one otherwise.
+                    strBAC = udtFieldParam.GetParamStr(strValue.Length + strValue.Count(Function(c) enc.GetBytes(c)(0) = 27))
                 End If
                 strParam = strData & strBAC & mstrESC & "D" & (i2 + 1).ToString("00")
 
@@ -401,8 +403,9 @@ Public Class clsDR300
             ' rotation.
             strRet = strRet & "0"
             strRet = strRet & .str文字間
-            ' The count is in Shift_JIS bytes, so a full-width character counts 2.
-            strRet = strRet & System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(.strName).ToString("00")
+            ' The count is in bytes sent, so a character that iso-2022-jp encodes after ESC, full-width
+            ' or half-width katakana, counts 2.
+            strRet = strRet & (.strName.Length + .strName.Count(Function(c) System.Text.Encoding.GetEncoding("iso-2022-jp").GetBytes(c)(0) = 27)).ToString("00")
             strRet = strRet & .str縦拡大
             strRet = strRet & .str横拡大
             strRet = strRet & .str18_21
@@ -428,7 +431,9 @@ Public Class clsDR300
         Catch e As Exception
             strErrorItem = e.Message
             MessageBox.Show(strErrorItem, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ' The error is shown to the user, and the method returns -1 instead of throwing.
+            ' The error is shown to the user, the port is closed, and the method returns -1
+            ' instead of throwing.
+            If gobjSerialPort IsNot Nothing Then gobjSerialPort.Close()
             Return -1
         End Try
 
@@ -454,10 +459,10 @@ Public Class clsDR300
         bytSend(0) = bytData
 
         Try
-            ' Only the first byte of the two-byte buffer is sent. Write errors are ignored.
+            ' Only the first byte of the two-byte buffer is sent. A write error returns -1.
             gobjSerialPort.Write(bytSend, 0, 1)
         Catch ex As Exception
-
+            SendLine = -1
         End Try
     End Function
     ' 入力されたラベルフィールドデータを対応する設定データに置き換える

@@ -293,6 +293,10 @@ Public Class frmManual
 
         If Rtn = 0 Then
             Rtn = YA0310.frmYA0310.MLmeControl1.Output()                            ' 印刷実行
+            If Rtn <> 0 Then
+                strMsg = "タグの印刷に失敗しました。 ｴﾗｰｺｰﾄﾞ = " & Rtn.ToString
+                MessageBox.Show(strMsg, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End If
         Else
             strMsg = "レイアウトの作成に失敗しました。 ｴﾗｰｺｰﾄﾞ = " & Rtn.ToString
             MessageBox.Show(strMsg, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -302,6 +306,8 @@ Public Class frmManual
         YA0310.frmYA0310.MLmeControl1.ClosePort()
         ' The cursor is restored only after the port is closed.
         Cursor = Cursors.Default
+
+        Return Rtn = 0
 
     End Function
 
@@ -344,8 +350,8 @@ Public Class frmManual
 
         Dim dbDenp As Integer = 0
 
-        ' An empty code is turned into "0" so that CLng below gets a number. Code 0 is then looked
-        ' up and normally reports "not found".
+        ' An empty code is turned into "0"; Val below reads a non-numeric code as 0 too. Code 0 is
+        ' then looked up and normally reports "not found".
         If Me.txtJAN.Text = "" Then
             Me.txtJAN.Text = "0"
         End If
@@ -357,7 +363,7 @@ Public Class frmManual
             With .mudtSYOHN(0)
                 .mintKAISYA = gintIni会社
                 .mintTENPO = fncCheck_CInt(Me.txtTenpo.Text)
-                .mlngCD = CLng(Me.txtJAN.Text)
+                .mlngCD = CLng(Val(Me.txtJAN.Text))
                 ' With the lock set to 1, the product is looked up under store 0 instead of the
                 ' entered store.
                 If gintSyohnTenpoLock = 1 Then
@@ -385,7 +391,7 @@ Public Class frmManual
                     If gintTypeNDATE = 2 Then           '商品マスタより取得
                         Me.txtNDATE.Text = .mintSSDATE.ToString("0000/00/00") ' 納期日（表示用）
                     Else                                '仕入ファイルより取得
-                        Me.txtNDATE.Text = GetDDATE(CLng(Me.txtJAN.Text), dbDenp).ToString("0000/00/00")    ' 納期日（表示用）
+                        Me.txtNDATE.Text = GetDDATE(CLng(Val(Me.txtJAN.Text)), dbDenp).ToString("0000/00/00")    ' 納期日（表示用）
                     End If
 
                     Me.txtHINBAN.Text = .mstrHINBAN                 ' 品番

@@ -20,13 +20,7 @@ Public Class DR300Tests
 
     <Fact>
     Public Sub PrintButtonSendsTheRegisteredTagsToTheDR300Port()
-        mfrmMain = StartProgram(SAMPLE_ROWS)
-        Using frm As New frmManual
-            frm.Show()
-            frm.txtJAN.Text = "4901234567894"
-            PressKey(frm.txtJAN, Keys.Enter)
-            PressKey(frm, Keys.F9)
-        End Using
+        RegisterProduct()
         Assert.Equal(1, gdtbPrint.Rows.Count)
 
         ' A pseudo-terminal stands in for the printer's port; what reaches it lands in strOut.
@@ -53,13 +47,40 @@ Public Class DR300Tests
         ' STX, the media command, each field's command and value (kanji as JIS codes), count, print, ETX.
         Dim strExpected As String = STX & ESC & "A" & ESC & "M" & "06000001100000000000000" &
             ESC & "L01" & "010004001000013110000" & ZEROS26 & ESC & "D01" & "4901234567894" &
-            ESC & "L02" & "001010001000004110000" & ZEROS26 & ESC & "D02" & "%V%i%&%9" &
+            ESC & "L02" & "001010001000008110000" & ZEROS26 & ESC & "D02" & "%V%i%&%9" &
             ESC & "L03" & "000013001000004110000" & ZEROS26 & ESC & "D03" & "0012" &
             ESC & "L04" & "00A016001000006220000" & ZEROS26 & ESC & "D04" & "\1,296" &
             ESC & "L05" & "001016015000004110000" & ZEROS26 & ESC & "D05" & "@G9~" &
             ESC & "Q0001" & ESC & "Z" & ETX
         Assert.Equal(strExpected, Text.Encoding.ASCII.GetString(bytOut))
         Assert.Equal(1, CInt(gdtbPrint.Rows(0).Item("Complete")))
+    End Sub
+
+    Private Sub RegisterProduct()
+        mfrmMain = StartProgram(SAMPLE_ROWS)
+        Using frm As New frmManual
+            frm.Show()
+            frm.txtJAN.Text = "4901234567894"
+            PressKey(frm.txtJAN, Keys.Enter)
+            PressKey(frm, Keys.F9)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AFieldTheLabelLayoutLacksIsLeftOutAndTheNextStillSent()
+        RegisterProduct()
+        Dim strLayout As String = IO.Path.GetTempFileName & ".mllay"
+        IO.File.WriteAllText(strLayout, "JAN1-CODE,BARCODE,0040,13,010,0,00,1,1,0")
+        IO.File.WriteAllText(strLayout.Replace("mllay", "DR300Field"),
+            "NO-SUCH-FIELD" & vbTab & "00" & vbTab & "1" & vbTab & "0100" & vbTab & "010" & vbTab & "0" & vbTab & "00" & vbTab & "1" & vbTab & "1" & vbTab & "0000" & vbCrLf &
+            "JAN1-CODE" & vbTab & "01" & vbTab & "0" & vbTab & "0040" & vbTab & "010" & vbTab & "0" & vbTab & "00" & vbTab & "1" & vbTab & "1" & vbTab & "0000" & vbCrLf)
+        mfrmMain.MLmeControl1.LayoutFile = strLayout
+        Dim objDR300 As New clsDR300(mfrmMain.MLmeControl1)
+        objDR300.Set_FieldParam()
+
+        Dim bytSend() As Byte = {}
+        Assert.Equal(0, objDR300.Set_FieldParamData(mfrmMain.dgvTag.Rows(0).Cells, bytSend))
+        Assert.Equal(ESC & "L02" & "010004001000013110000" & ZEROS26 & ESC & "D02" & "4901234567894", Text.Encoding.ASCII.GetString(bytSend))
     End Sub
 
     Private Shared Function GetData(ByVal strName As String, ByVal udtItem As clsLabelTag.typeSATO.Item) As String

@@ -38,6 +38,12 @@ Public Class ManualTests
     End Sub
 
     <Fact>
+    Public Sub EnterOnANonNumericJanReportsNoSuchProduct()
+        mfrm.txtJAN.Text = "ABC"
+        Assert.Equal("この商品はありません。", MessageShownBy(Sub() PressKey(mfrm.txtJAN, Keys.Enter)))
+    End Sub
+
+    <Fact>
     Public Sub StoreLockAndDeliveryDateSettingChooseWhereTheLookupReads()
         ' Store 2 has no such product: with the lock the store-0 row is read, and type 2 takes the
         ' delivery date from the product master instead of the purchase file.

@@ -69,4 +69,27 @@ Module TestProgram
         tmr.Start()
     End Sub
 
+    ''' <summary>
+    ''' Runs the action, answering the message box it shows; returns that message, or Nothing.
+    ''' </summary>
+    Function MessageShownBy(ByVal act As Action) As String
+        Dim strMessage As String = Nothing
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms
+                                     If frm.GetType.Name <> "MessageBoxForm" Then Continue For
+                                     strMessage = CStr(frm.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm))
+                                     frm.Close()
+                                     Exit For
+                                 Next
+                             End Sub
+        tmr.Start()
+        Try
+            act()
+        Finally
+            tmr.Dispose()
+        End Try
+        Return strMessage
+    End Function
+
 End Module

@@ -353,9 +353,7 @@ Public Class clsDR300
                     '' 印刷伝票データ編集（Item用）
                     strValue = GetData(glstItemForm(i), udtItem)
                     udtFieldParam = glstFieldParam(i2)
-                    ' The count is in bytes sent: two for a character that iso-2022-jp encodes
-                    ' after ESC (see the loop below), one otherwise.
-                    strBAC = udtFieldParam.GetParamStr(strValue.Length + strValue.Count(Function(c) enc.GetBytes(c)(0) = 27))
+                    strBAC = udtFieldParam.GetParamStr(GetSendLength(strValue))
                 End If
                 strParam = strData & strBAC & mstrESC & "D" & (i2 + 1).ToString("00")
 
@@ -403,9 +401,7 @@ Public Class clsDR300
             ' rotation.
             strRet = strRet & "0"
             strRet = strRet & .str文字間
-            ' The count is in bytes sent, so a character that iso-2022-jp encodes after ESC, full-width
-            ' or half-width katakana, counts 2.
-            strRet = strRet & (.strName.Length + .strName.Count(Function(c) System.Text.Encoding.GetEncoding("iso-2022-jp").GetBytes(c)(0) = 27)).ToString("00")
+            strRet = strRet & GetSendLength(.strName).ToString("00")
             strRet = strRet & .str縦拡大
             strRet = strRet & .str横拡大
             strRet = strRet & .str18_21
@@ -413,6 +409,13 @@ Public Class clsDR300
         End With
 
         Return strRet
+    End Function
+
+    ' The byte count that Set_FieldParamData sends for strValue: 2 for a character that iso-2022-jp
+    ' encodes after ESC (full-width or half-width katakana), 1 otherwise.
+    Private Function GetSendLength(ByVal strValue As String) As Integer
+        Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("iso-2022-jp")
+        Return strValue.Length + strValue.Count(Function(c) enc.GetBytes(c)(0) = 27)
     End Function
 
     ' PortOpen

@@ -71,9 +71,8 @@ Public Class DR300Tests
         RegisterProduct()
         Dim strLayout As String = IO.Path.GetTempFileName & ".mllay"
         IO.File.WriteAllText(strLayout, "JAN1-CODE,BARCODE,0040,13,010,0,00,1,1,0")
-        IO.File.WriteAllText(strLayout.Replace("mllay", "DR300Field"),
-            "NO-SUCH-FIELD" & vbTab & "00" & vbTab & "1" & vbTab & "0100" & vbTab & "010" & vbTab & "0" & vbTab & "00" & vbTab & "1" & vbTab & "1" & vbTab & "0000" & vbCrLf &
-            "JAN1-CODE" & vbTab & "01" & vbTab & "0" & vbTab & "0040" & vbTab & "010" & vbTab & "0" & vbTab & "00" & vbTab & "1" & vbTab & "1" & vbTab & "0000" & vbCrLf)
+        IO.File.WriteAllText(strLayout.Replace("mllay", "DR300Field"), ("NO-SUCH-FIELD 00 1 0100 010 0 00 1 1 0000" & vbCrLf &
+                                                                        "JAN1-CODE 01 0 0040 010 0 00 1 1 0000" & vbCrLf).Replace(" ", vbTab))
         mfrmMain.MLmeControl1.LayoutFile = strLayout
         Dim objDR300 As New clsDR300(mfrmMain.MLmeControl1)
         objDR300.Set_FieldParam()

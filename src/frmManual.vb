@@ -33,7 +33,7 @@ Public Class frmManual
         With Me
             ' 既定値を設定する
             .txtTenpo.Text = gintIni店舗.ToString
-            .lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, CObj(fncCheck_CInt(Me.txtTenpo.Text)))
+            .lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, fncCheck_CInt(Me.txtTenpo.Text))
 
             ' ｼｽﾃﾑﾒﾆｭｰﾎﾟｼﾞｼｮﾝに記録された前回終了時の位置情報を復元
             If gintManualPos <> 0 Then .Left = gintManualPos
@@ -180,8 +180,6 @@ Public Class frmManual
     ''' </summary>
     Private Sub rbn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSyohn.CheckedChanged, rbnTest.CheckedChanged
 
-        Dim blnWk As Boolean = Me.rbnSyohn.Checked
-
     End Sub
 
 
@@ -285,7 +283,7 @@ Public Class frmManual
         rec.lngJAN2_UKIN = MakeJAN2(rec.intBUMON, rec.decUKIN)  ' 2017.02.02
         rec.intSIZENO = fncCheck_CInt(Me.txtSIZENO.Text)    'サイズ番号
         '   季節 ｺｰﾄﾞ→名称
-        rec.strKISETU_NM = fncGetNM_MyTable(gdtbKISETU, CObj(rec.intKISETU))
+        rec.strKISETU_NM = fncGetNM_MyTable(gdtbKISETU, rec.intKISETU)
 
         ' A nonzero result means the layout could not be filled, and nothing is output. The port
         ' is still closed below either way.
@@ -379,7 +377,7 @@ Public Class frmManual
                     Me.txtSIZENM.Text = .mstrSSIZE                  ' サイズ名称
 
                     ' ﾒｰｶｰ/ﾌﾞﾗﾝﾄﾞ名称の取得・表示
-                    Me.txtBLANDNM.Text = fncGetNM_MyTable(gdtbMAKER, CObj(.mintMAKER))
+                    Me.txtBLANDNM.Text = fncGetNM_MyTable(gdtbMAKER, .mintMAKER)
 
                     Me.txtSIIRE.Text = .mintSIIRE.ToString          ' 仕入先
                     ' The date is stored as yyyymmdd, for example 20160219 becomes "2016/02/19".
@@ -452,7 +450,7 @@ Public Class frmManual
     End Sub
 
     Private Sub txtTenpo_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTenpo.Validated
-        Me.lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, CObj(fncCheck_CInt(Me.txtTenpo.Text)))
+        Me.lblTenpoNM.Text = fncGetNM_MyTable(gdtbTENPO, fncCheck_CInt(Me.txtTenpo.Text))
         Me.lblTenpoNM.Refresh()
     End Sub
 

@@ -149,11 +149,10 @@ Public Class clsDR300
     ' ラベルフィールド情報を取得する
     Public Function GetLabelInfo(ByVal lstItemForm As List(Of ItemForm)) As Integer
         Dim intRet As Integer = -1
-        Dim intPos As Integer = Nothing
+        Dim intPos As Integer = 0
         Dim objFieldsData As Object = Nothing
         Dim udtItemForm As New ItemForm
 
-        intPos = 0
         ' A result of 0 means success; any other value is passed back unchanged.
         intRet = gctlMLme.GetInputFields(intPos, objFieldsData)
 
@@ -334,16 +333,14 @@ Public Class clsDR300
                 ' the numbering.
                 strData = mstrESC & "L" & (i2 + 1).ToString("00")
 
-                If glstFieldParam(i2).str回転 = "9" Then
+                If udtFieldParam.str回転 = "9" Then
                     ' 固定文字
                     ' 固定文字の場合、データ、型式とも、フィールド名を設定する
-                    udtFieldParam = glstFieldParam(i2)
                     strValue = udtFieldParam.strName
-                    strBAC = MakeFieldParam_固定文字(glstFieldParam(i2))
+                    strBAC = MakeFieldParam_固定文字(udtFieldParam)
                 Else
                     ' ラベルモジの検索
                     For i = 0 To glstItemForm.Count - 1
-                        udtFieldParam = glstFieldParam(i2)
                         If udtFieldParam.strName = glstItemForm(i).strName Then
                             Exit For
                         End If
@@ -352,7 +349,6 @@ Public Class clsDR300
                     If i = glstItemForm.Count Then Continue For
                     '' 印刷伝票データ編集（Item用）
                     strValue = GetData(glstItemForm(i), udtItem)
-                    udtFieldParam = glstFieldParam(i2)
                     strBAC = udtFieldParam.GetParamStr(GetSendLength(strValue))
                 End If
                 strParam = strData & strBAC & mstrESC & "D" & (i2 + 1).ToString("00")

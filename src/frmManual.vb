@@ -346,7 +346,7 @@ Public Class frmManual
 
         Dim strMsg As String            ' ﾒｯｾｰｼﾞ
 
-        Dim dbDenp As Integer = 0
+        Dim intDenp As Integer = 0
 
         ' An empty code is turned into "0"; Val below reads a non-numeric code as 0 too. Code 0 is
         ' then looked up and normally reports "not found".
@@ -384,12 +384,12 @@ Public Class frmManual
                     Me.txtDate.Text = Format(.mintESDATE, "0000/00/00")   ' 登録日付
 
 
-                    ' When the type is 2, GetDDATE is not called, so dbDenp stays 0 and txtDENP
+                    ' When the type is 2, GetDDATE is not called, so intDenp stays 0 and txtDENP
                     ' shows "0".
                     If gintTypeNDATE = 2 Then           '商品マスタより取得
                         Me.txtNDATE.Text = .mintSSDATE.ToString("0000/00/00") ' 納期日（表示用）
                     Else                                '仕入ファイルより取得
-                        Me.txtNDATE.Text = GetDDATE(CLng(Val(Me.txtJAN.Text)), dbDenp).ToString("0000/00/00")    ' 納期日（表示用）
+                        Me.txtNDATE.Text = GetDDATE(CLng(Val(Me.txtJAN.Text)), intDenp).ToString("0000/00/00")    ' 納期日（表示用）
                     End If
 
                     Me.txtHINBAN.Text = .mstrHINBAN                 ' 品番
@@ -410,7 +410,7 @@ Public Class frmManual
                         Me.cboITAK.SelectedIndex = .mintITAK        ' 委託区分
                     End If
                     Me.txtSIZENO.Text = .mintSIZENO.ToString        ' サイズ№
-                    Me.txtDENP.Text = dbDenp.ToString               ' 入荷伝票№
+                    Me.txtDENP.Text = intDenp.ToString               ' 入荷伝票№
                 End With
 
             Else
@@ -485,7 +485,7 @@ Public Class frmManual
     ''' <history>作成　2016.2.19</history>
     Private Function GetDDATE(ByVal lngJan As Long, ByRef intDENP As Integer) As Integer
 
-        Dim dbDDate As Integer = 0          '   発生日（和暦）← 納期日-2
+        Dim intDDate As Integer = 0          '   発生日（和暦）← 納期日-2
 
         Dim strSQL As String = ""
         Dim dr As OracleDataReader = Nothing
@@ -516,7 +516,7 @@ Public Class frmManual
                 If .HasRows = True Then                                         ' データがあるとき
                     If .Read Then                                               ' 読込み 
 
-                        dbDDate = CInt(.Item("DDATE"))
+                        intDDate = CInt(.Item("DDATE"))
                         intDENP = CInt(.Item("DENP"))
 
                     End If
@@ -537,7 +537,7 @@ Public Class frmManual
             gobjCommDB.mcmdMate.Parameters.Clear()
         End If
 
-        Return dbDDate
+        Return intDDate
 
     End Function
 

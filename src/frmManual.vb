@@ -410,7 +410,7 @@ Public Class frmManual
                         Me.cboITAK.SelectedIndex = .mintITAK        ' 委託区分
                     End If
                     Me.txtSIZENO.Text = .mintSIZENO.ToString        ' サイズ№
-                    Me.txtDENP.Text = intDenp.ToString               ' 入荷伝票№
+                    Me.txtDENP.Text = intDenp.ToString              ' 入荷伝票№
                 End With
 
             Else
@@ -485,7 +485,7 @@ Public Class frmManual
     ''' <history>作成　2016.2.19</history>
     Private Function GetDDATE(ByVal lngJan As Long, ByRef intDENP As Integer) As Integer
 
-        Dim intDDate As Integer = 0          '   発生日（和暦）← 納期日-2
+        Dim intDDate As Integer = 0         '   発生日（和暦）← 納期日-2
 
         Dim strSQL As String = ""
         Dim dr As OracleDataReader = Nothing
